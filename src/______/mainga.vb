@@ -52,8 +52,8 @@ Public Class mainga
         Dim sux001 As Integer
         For sux001 = 0 To sux - 1
             ' Items 0 to sux - 1 are this scan's folders only if forda1 was empty beforehand.
-            pass002 = pass001 & "\" & forda1.Items(sux001) & "\mmains.csv"
-            pass003 = pass001 & "\" & forda1.Items(sux001) & "\"
+            pass002 = pass001 & IO.Path.DirectorySeparatorChar & forda1.Items(sux001) & IO.Path.DirectorySeparatorChar & "mmains.csv"
+            pass003 = pass001 & IO.Path.DirectorySeparatorChar & forda1.Items(sux001) & IO.Path.DirectorySeparatorChar
             text001.Text = pass002
 
             'ファイルチェック２'
@@ -525,6 +525,7 @@ Public Class mainga
         End If
     End Sub
     Private Sub mainga_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        filechk()
     End Sub
     Private Sub sentaku001_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sentaku001.SelectedIndexChanged
         Dim loop0 As Integer
@@ -565,8 +566,8 @@ Public Class mainga
 
         ' The folder must already hold makuga1.bmp, so no new-folder button is offered.
         If fldb1.ShowDialog() = DialogResult.OK Then
-            ' fdpass ends in "\" so file names can be appended directly.
-            data.fdpass.Text = fldb1.SelectedPath & "\"
+            ' fdpass ends in a separator so file names can be appended directly.
+            data.fdpass.Text = fldb1.SelectedPath & IO.Path.DirectorySeparatorChar
             Dim wk1 As String
             Dim wk2 As String
             Dim wk3 As Integer
@@ -821,7 +822,7 @@ A002:
         fldb1.ShowNewFolderButton = False
 
         If fldb1.ShowDialog() = DialogResult.OK Then
-            data.fdpass.Text = fldb1.SelectedPath & "\"
+            data.fdpass.Text = fldb1.SelectedPath & IO.Path.DirectorySeparatorChar
             Dim wk1 As String
             Dim wk2 As String
             Dim wk3 As Integer

@@ -42,8 +42,8 @@ Public Class mainga
 
         For i = 0 To icnt - 1
 
-            picpath = folpath & "\" & forda1.Items(i) & "\" & "mmains.csv"
-            folname = folpath & "\" & forda1.Items(i) & "\"
+            picpath = folpath & IO.Path.DirectorySeparatorChar & forda1.Items(i) & IO.Path.DirectorySeparatorChar & "mmains.csv"
+            folname = folpath & IO.Path.DirectorySeparatorChar & forda1.Items(i) & IO.Path.DirectorySeparatorChar
             text001.Text = picpath
 
             If My.Computer.FileSystem.FileExists(picpath) Then
@@ -369,7 +369,7 @@ Public Class mainga
     End Sub
 
     Private Sub mainga_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        filechk()
     End Sub
 
     Private Sub sentaku001_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sentaku001.SelectedIndexChanged

@@ -1,0 +1,144 @@
+Imports System.IO
+Imports System.Text
+Imports System.Threading
+
+''' <summary>
+''' Makes sign data sets in a temporary folder and runs a test the way the program runs: on a UI
+''' thread of its own (so the forms' default instances start fresh), in that folder.
+''' </summary>
+Public Module SignSet
+
+    ''' <summary>A split set (type 1, motion 1): 4 entries of 40x160 on strip 1, 3 of 30x120 on strip 2, gap 2.</summary>
+    Public Const SplitHeader As String = "見本,thumb.bmp,01a,0,0,n,1,3,2,40,160,30,120,1,2,0,1,10,10,10,60,0,0"
+
+    ''' <summary>Returns the header with field index = value.</summary>
+    Public Function WithField(ByVal header As String, ByVal index As Integer, ByVal value As String) As String
+        Dim f() As String = header.Split(","c)
+        f(index) = value
+        Return String.Join(",", f)
+    End Function
+
+    Public Function NewRoot() As String
+        Dim root As String = Path.Combine(Path.GetTempPath(), "makukuru-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(root)
+        Return root
+    End Function
+
+    ''' <summary>
+    ''' Writes folder\mmains.csv in Shift-JIS with entries named 一0.., 二0.. and the given codes
+    ''' (one letter each), and the strips, thumbnail, overlays and background it names.
+    ''' </summary>
+    Public Function MakeSet(ByVal root As String, ByVal folder As String, ByVal header As String, ByVal codes1 As String, ByVal codes2 As String) As String
+        Dim dir As String = Path.Combine(root, folder)
+        Directory.CreateDirectory(dir)
+        Dim f() As String = header.Split(","c)
+        Dim lines As New List(Of String) From {header}
+        For i As Integer = 0 To codes1.Length - 1
+            lines.Add("一" & i & "," & codes1(i))
+        Next
+        lines.Add("#ここから表示２,#ここから表示２")
+        For i As Integer = 0 To codes2.Length - 1
+            lines.Add("二" & i & "," & codes2(i))
+        Next
+        File.WriteAllText(Path.Combine(dir, "mmains.csv"), String.Join(vbCrLf, lines) & vbCrLf, Encoding.GetEncoding(932))
+        Dim gap As Integer = CInt(f(14))
+        WriteStrip(Path.Combine(dir, "makuga1.bmp"), CInt(f(10)), CInt(f(9)), gap, codes1.Length)
+        WriteStrip(Path.Combine(dir, "makuga2.bmp"), CInt(f(12)), CInt(f(11)), gap, Math.Max(codes2.Length, 1))
+        WriteStrip(Path.Combine(dir, "mado1.bmp"), CInt(f(10)), CInt(f(9)), 0, 1)
+        WriteStrip(Path.Combine(dir, "mado2.bmp"), CInt(f(12)), CInt(f(11)), 0, 1)
+        WriteStrip(Path.Combine(dir, "haikei.bmp"), 400, 140, 0, 1)
+        If f(1) <> "n" Then WriteStrip(Path.Combine(dir, f(1)), 60, 40, 0, 1)
+        Return dir & Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>
+    ''' Writes an 8-bit indexed BMP of frames stacked top to bottom, frame i in palette colour i + 1
+    ''' and the gaps in colour 0 (black).
+    ''' </summary>
+    Public Sub WriteStrip(ByVal file As String, ByVal width As Integer, ByVal frameHeight As Integer, ByVal gap As Integer, ByVal frames As Integer)
+        Dim height As Integer = frames * (frameHeight + gap)
+        Dim stride As Integer = (width + 3) And Not 3
+        Using w As New BinaryWriter(System.IO.File.Create(file))
+            w.Write(New Byte() {66, 77})
+            w.Write(54 + 1024 + stride * height)
+            w.Write(0)
+            w.Write(54 + 1024)
+            w.Write(40) : w.Write(width) : w.Write(height)
+            w.Write(CShort(1)) : w.Write(CShort(8))
+            w.Write(0) : w.Write(stride * height) : w.Write(2835) : w.Write(2835) : w.Write(256) : w.Write(0)
+            For c As Integer = 0 To 255
+                w.Write(CByte((c * 97) Mod 256)) : w.Write(CByte((c * 53) Mod 256)) : w.Write(CByte(If(c = 0, 0, 255 - c))) : w.Write(CByte(0))
+            Next
+            For y As Integer = height - 1 To 0 Step -1
+                Dim row(stride - 1) As Byte
+                Dim inFrame As Boolean = (y Mod (frameHeight + gap)) < frameHeight
+                Dim colour As Byte = CByte(If(inFrame, y \ (frameHeight + gap) + 1, 0))
+                For x As Integer = 0 To width - 1
+                    row(x) = colour
+                Next
+                w.Write(row)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>Runs body on a new STA thread with root as the current directory, and rethrows its failure.</summary>
+    Public Sub RunIn(ByVal root As String, ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    Directory.SetCurrentDirectory(root)
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                Finally
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Lets the forms' timers run until done() holds, for at most ms milliseconds.</summary>
+    Public Function Pump(ByVal done As Func(Of Boolean), Optional ByVal ms As Integer = 20000) As Boolean
+        Dim sw As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If done() Then Return True
+            Thread.Sleep(5)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Answers the next message box on this thread by clicking its button whose text is answer
+    ''' (Yes, No, OK), and records the box's text into shown.
+    ''' </summary>
+    Public Sub Answer(ByVal answer As String, Optional ByVal shown As List(Of String) = Nothing)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       t.Stop()
+                                       If shown IsNot Nothing Then shown.Add(f.Text)
+                                       For Each b As Button In AllControls(f).OfType(Of Button)()
+                                           If b.Text = answer Then b.PerformClick() : Return
+                                       Next
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Dim list As New List(Of Control)
+        For Each c As Control In parent.Controls
+            list.Add(c)
+            list.AddRange(AllControls(c))
+        Next
+        Return list
+    End Function
+End Module
