@@ -8,6 +8,8 @@ Imports System.Threading
 ''' </summary>
 Public Module SignSet
 
+    Private uiFailure As Exception
+
     ''' <summary>A split set (type 1, motion 1): 4 entries of 40x160 on strip 1, 3 of 30x120 on strip 2, gap 2.</summary>
     Public Const SplitHeader As String = "見本,thumb.bmp,01a,0,0,n,1,3,2,40,160,30,120,1,2,0,1,10,10,10,60,0,0"
 
@@ -26,13 +28,15 @@ Public Module SignSet
 
     ''' <summary>
     ''' Writes folder\mmains.csv in Shift-JIS with entries named 一0.., 二0.. and the given codes
-    ''' (one letter each), and the strips, thumbnail, overlays and background it names.
+    ''' (one letter each; fields 7 and 8 follow their counts), and the strips, thumbnail, overlays and background it names.
     ''' </summary>
     Public Function MakeSet(ByVal root As String, ByVal folder As String, ByVal header As String, ByVal codes1 As String, ByVal codes2 As String) As String
         Dim dir As String = Path.Combine(root, folder)
         Directory.CreateDirectory(dir)
         Dim f() As String = header.Split(","c)
-        Dim lines As New List(Of String) From {header}
+        f(7) = (codes1.Length - 1).ToString()
+        f(8) = (codes2.Length - 1).ToString()
+        Dim lines As New List(Of String) From {String.Join(",", f)}
         For i As Integer = 0 To codes1.Length - 1
             lines.Add("一" & i & "," & codes1(i))
         Next
@@ -85,12 +89,17 @@ Public Module SignSet
     Public Sub RunIn(ByVal root As String, ByVal body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
+                                Dim onUi As ThreadExceptionEventHandler = Sub(s, e) uiFailure = e.Exception
+                                AddHandler Application.ThreadException, onUi
                                 Try
+                                    uiFailure = Nothing
                                     Directory.SetCurrentDirectory(root)
                                     body()
+                                    If uiFailure IsNot Nothing Then Throw uiFailure
                                 Catch ex As Exception
                                     failure = ex
                                 Finally
+                                    RemoveHandler Application.ThreadException, onUi
                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         f.Dispose()
                                     Next
@@ -107,6 +116,7 @@ Public Module SignSet
         Dim sw As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
         Do
             Application.DoEvents()
+            If uiFailure IsNot Nothing Then Throw New Exception("in an event handler: " & uiFailure.Message, uiFailure)
             If done() Then Return True
             Thread.Sleep(5)
         Loop While sw.ElapsedMilliseconds < ms

@@ -77,7 +77,7 @@ Partial Class hyoji
         '
         'syubetsu0
         '
-        Me.syubetsu0.Location = New System.Drawing.Point(12, 12)
+        Me.syubetsu0.Location = New System.Drawing.Point(0, 0)
         Me.syubetsu0.Name = "syubetsu0"
         Me.syubetsu0.Size = New System.Drawing.Size(160, 50)
         Me.syubetsu0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -86,7 +86,7 @@ Partial Class hyoji
         '
         'ikisaki0
         '
-        Me.ikisaki0.Location = New System.Drawing.Point(195, 1)
+        Me.ikisaki0.Location = New System.Drawing.Point(0, 0)
         Me.ikisaki0.Name = "ikisaki0"
         Me.ikisaki0.Size = New System.Drawing.Size(152, 49)
         Me.ikisaki0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -192,6 +192,7 @@ Partial Class hyoji
         Me.zahyoS.Name = "zahyoS"
         Me.zahyoS.Size = New System.Drawing.Size(83, 19)
         Me.zahyoS.TabIndex = 16
+        Me.zahyoS.Text = "0"
         '
         'zahyoI
         '
@@ -199,6 +200,7 @@ Partial Class hyoji
         Me.zahyoI.Name = "zahyoI"
         Me.zahyoI.Size = New System.Drawing.Size(83, 19)
         Me.zahyoI.TabIndex = 17
+        Me.zahyoI.Text = "0"
         '
         'haikeiPic
         '
@@ -289,7 +291,7 @@ Partial Class hyoji
         Me.haikeiB.BackColor = System.Drawing.Color.Transparent
         Me.haikeiB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.haikeiB.InitialImage = Nothing
-        Me.haikeiB.Location = New System.Drawing.Point(217, 73)
+        Me.haikeiB.Location = New System.Drawing.Point(0, 0)
         Me.haikeiB.Name = "haikeiB"
         Me.haikeiB.Size = New System.Drawing.Size(146, 41)
         Me.haikeiB.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -302,6 +304,7 @@ Partial Class hyoji
         Me.LEDflg2.Name = "LEDflg2"
         Me.LEDflg2.Size = New System.Drawing.Size(30, 19)
         Me.LEDflg2.TabIndex = 27
+        Me.LEDflg2.Text = "0"
         '
         'Timer6
         '
@@ -347,9 +350,9 @@ Partial Class hyoji
         Me.Controls.Add(Me.syuM)
         Me.Controls.Add(Me.flgzido)
         Me.Controls.Add(Me.LEDflg2)
-        Me.Controls.Add(Me.haikeiB)
-        Me.Controls.Add(Me.ikisaki0)
-        Me.Controls.Add(Me.haikeiA)
+        Me.ikisaki0.Controls.Add(Me.haikeiB)
+        Me.haikei2.Controls.Add(Me.ikisaki0)
+        Me.syubetsu0.Controls.Add(Me.haikeiA)
         Me.Controls.Add(Me.haikei)
         Me.Controls.Add(Me.haikei2)
         Me.Controls.Add(Me.Button1)
@@ -370,7 +373,7 @@ Partial Class hyoji
         Me.Controls.Add(Me.Llist2)
         Me.Controls.Add(Me.Llist1)
         Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.syubetsu0)
+        Me.haikei.Controls.Add(Me.syubetsu0)
         Me.Controls.Add(Me.haikeiPic)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False

@@ -126,6 +126,7 @@ Public Class mainga
         ' These lists are cleared so that confirming again does not add to the earlier entries.
         hyoji.Llist1.Items.Clear()
         hyoji.Llist2.Items.Clear()
+        hyoji.Llist3.Items.Clear()
         sosaban.syubetu00.Items.Clear()
         sosaban.ikisaki00.Items.Clear()
 
@@ -170,6 +171,8 @@ Public Class mainga
 
             hyoji.haikeiPic.Image = System.Drawing.Image.FromFile(hosoku)
 
+        Else
+            hyoji.haikeiPic.Image = Nothing
         End If
 
         hosoku = spos1(6)
