@@ -143,6 +143,27 @@ Public Module SignSet
         t.Start()
     End Sub
 
+    ''' <summary>
+    ''' Answers the next folder dialog on this thread (Mono's FolderBrowserDialog, found through its
+    ''' tree) by setting its path to folder and pressing OK.
+    ''' </summary>
+    Public Sub AnswerFolder(ByVal folder As String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   Dim tree As Control = AllControls(f).FirstOrDefault(Function(c) c.GetType().Name = "FolderBrowserTreeView")
+                                   If tree IsNot Nothing Then
+                                       t.Stop()
+                                       Dim dialog As FolderBrowserDialog = tree.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Select(Function(fi) fi.GetValue(tree)).OfType(Of FolderBrowserDialog)().First()
+                                       dialog.SelectedPath = folder
+                                       AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                       Return
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Dim list As New List(Of Control)
         For Each c As Control In parent.Controls

@@ -281,11 +281,8 @@ Partial Public Class hyoji
         Dim filename As String
         filename = data.fdpass.Text + "makuga2.bmp"
         If My.Computer.FileSystem.FileExists(filename) Then
-            ' Image.FromFile keeps its file locked until the image is disposed, so the old image
-            ' is disposed before being replaced.
-            ichihen.haikeiPic.Image.Dispose()
-            ichihen.haikeiPic.Image = Nothing
-            ichihen.haikeiPic.Image = Image.FromFile(filename)
+            ikisaki0.Image = Image.FromFile(filename)
+            ichihen.ikisaki0.Image = Image.FromFile(filename)
         Else
             MessageBox.Show("このフォルダには右側表示用画像「" & "makuga2.bmp" & "」がありません。", "あっ", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub

@@ -177,7 +177,7 @@ Partial Public Class hyoji
 
         Dim j6 As String
 
-        j6 = 0
+        j6 = eiwa.Text
         data.meinL.Items.RemoveAt(15)
         data.meinL.Items.Insert(15, j6)
 

@@ -87,7 +87,7 @@ Partial Class ichihen
         '
         'syubetsu0
         '
-        Me.syubetsu0.Location = New System.Drawing.Point(12, 12)
+        Me.syubetsu0.Location = New System.Drawing.Point(0, 0)
         Me.syubetsu0.Name = "syubetsu0"
         Me.syubetsu0.Size = New System.Drawing.Size(160, 50)
         Me.syubetsu0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -96,7 +96,7 @@ Partial Class ichihen
         '
         'ikisaki0
         '
-        Me.ikisaki0.Location = New System.Drawing.Point(195, 1)
+        Me.ikisaki0.Location = New System.Drawing.Point(0, 0)
         Me.ikisaki0.Name = "ikisaki0"
         Me.ikisaki0.Size = New System.Drawing.Size(152, 49)
         Me.ikisaki0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -307,7 +307,7 @@ Partial Class ichihen
         Me.haikeiB.BackColor = System.Drawing.Color.Transparent
         Me.haikeiB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.haikeiB.InitialImage = Nothing
-        Me.haikeiB.Location = New System.Drawing.Point(217, 73)
+        Me.haikeiB.Location = New System.Drawing.Point(0, 0)
         Me.haikeiB.Name = "haikeiB"
         Me.haikeiB.Size = New System.Drawing.Size(146, 41)
         Me.haikeiB.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -472,9 +472,9 @@ Partial Class ichihen
         Me.Controls.Add(Me.syuza)
         Me.Controls.Add(Me.flgzido)
         Me.Controls.Add(Me.LEDflg2)
-        Me.Controls.Add(Me.haikeiB)
-        Me.Controls.Add(Me.ikisaki0)
-        Me.Controls.Add(Me.haikeiA)
+        Me.ikisaki0.Controls.Add(Me.haikeiB)
+        Me.haikei2.Controls.Add(Me.ikisaki0)
+        Me.syubetsu0.Controls.Add(Me.haikeiA)
         Me.Controls.Add(Me.haikei)
         Me.Controls.Add(Me.haikei2)
         Me.Controls.Add(Me.Button1)
@@ -494,7 +494,7 @@ Partial Class ichihen
         Me.Controls.Add(Me.syuima)
         Me.Controls.Add(Me.Llist2)
         Me.Controls.Add(Me.Llist1)
-        Me.Controls.Add(Me.syubetsu0)
+        Me.haikei.Controls.Add(Me.syubetsu0)
         Me.Controls.Add(Me.haikeiPic)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False

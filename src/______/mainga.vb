@@ -188,8 +188,8 @@ Public Class mainga
         ichihen.haikei2.Top = wkh
 
 
-        ' uhigh 1 to 3 means a split display with a second section. 0 leaves section 2 out of the
-        ' lists.
+        ' uhigh 1 to 3 means a split display, which also loads the second strip's images. Section 2
+        ' is read into the lists whatever uhigh holds, as 新規作成 adds it.
         uhigh = metap(6) '上側１か２' 行先表示かどうか'
         max1 = metap(7) '上側最大数' 
         yoko = metap(8) '横最大数'
@@ -270,29 +270,29 @@ Public Class mainga
 
         End If
 
-        If uhigh = 1 Or uhigh = 2 Or uhigh = 3 Then
-            wk2 = "#ここから表示２"
-            data.taisyoL.Items.Add(wk2)
-            wk2 = "#ここから表示２"
-            data.jidoL.Items.Add(wk2)
-            ' This line between the two sections is read and dropped. The "#ここから表示２" marker takes
-            ' its place in taisyoL and jidoL but not in hyoji.dataL. So after section 1, a dataL
-            ' index is one less than the matching taisyoL index.
+        wk2 = "#ここから表示２"
+        data.taisyoL.Items.Add(wk2)
+        wk2 = "#ここから表示２"
+        data.jidoL.Items.Add(wk2)
+        ' This line between the two sections is read and dropped. The "#ここから表示２" marker takes
+        ' its place in taisyoL and jidoL but not in hyoji.dataL. So after section 1, a dataL
+        ' index is one less than the matching taisyoL index.
+        wk1 = strwk.ReadLine
+
+        ' Reads yoko + 1 rows, where yoko is header field 8, with the same two-field rule as
+        ' section 1.
+        For wk5 = 0 To yoko
             wk1 = strwk.ReadLine
+            metap = wk1.Split(",")
+            wk2 = metap(0)
+            data.taisyoL.Items.Add(wk2)
+            hyoji.dataL.Items.Add(wk2)
 
-            ' Reads yoko + 1 rows, where yoko is header field 8, with the same two-field rule as
-            ' section 1.
-            For wk5 = 0 To yoko
-                wk1 = strwk.ReadLine
-                metap = wk1.Split(",")
-                wk2 = metap(0)
-                data.taisyoL.Items.Add(wk2)
-                hyoji.dataL.Items.Add(wk2)
+            wk2 = metap(1)
+            data.jidoL.Items.Add(wk2)
 
-                wk2 = metap(1)
-                data.jidoL.Items.Add(wk2)
-
-            Next
+        Next
+        If uhigh = 1 Or uhigh = 2 Or uhigh = 3 Then
             max1 = data.meinL.Items(11) 'ikizoka1' 
             yoko = data.meinL.Items(12) 'ikizoka2' 
             haikei2 = data.meinL.Items(22)
