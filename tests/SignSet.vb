@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Text
 Imports System.Threading
+Imports Xunit
 
 ''' <summary>
 ''' Makes sign data sets in a temporary folder and runs a test the way the program runs: on a UI
@@ -83,6 +84,44 @@ Public Module SignSet
                 w.Write(row)
             Next
         End Using
+    End Sub
+
+    ''' <summary>Runs body as RunIn does, in a new folder holding one SplitHeader set "a" (codes udfo / udf).</summary>
+    Public Sub RunInSampleSet(ByVal body As Action)
+        Dim root As String = NewRoot()
+        MakeSet(root, "a", SplitHeader, "udfo", "udf")
+        RunIn(root, body)
+    End Sub
+
+    ''' <summary>
+    ''' The start screen of either program, started among a set and a folder without one, lists only
+    ''' the set's name and previews its thumbnail when it is chosen.
+    ''' </summary>
+    Public Sub CheckStartScreen(ByVal start As Func(Of Form), ByVal names As Func(Of ListBox), ByVal preview As Func(Of PictureBox))
+        Dim root As String = NewRoot()
+        MakeSet(root, "a", SplitHeader, "udfo", "udf")
+        Directory.CreateDirectory(Path.Combine(root, "empty"))
+        RunIn(root, Sub()
+                        start().Show()
+                        Assert.Equal(New String() {"見本"}, names().Items.Cast(Of String)().ToArray())
+                        names().SelectedIndex = 0
+                        Assert.Equal(60, preview().Image.Width)
+                    End Sub)
+    End Sub
+
+    ''' <summary>終了 on the start screen of either program asks first; No keeps it, Yes ends the program.</summary>
+    Public Sub CheckQuit(ByVal start As Func(Of Form), ByVal quit As Func(Of Button))
+        RunInSampleSet(Sub()
+                           start().Show()
+                           Dim asked As New List(Of String)
+                           Answer("No", asked)
+                           quit().PerformClick()
+                           Assert.Equal(New String() {"終了"}, asked.ToArray())
+                           Assert.True(start().Visible)
+                           Answer("Yes")
+                           quit().PerformClick()
+                           Assert.True(Pump(Function() start().IsDisposed Or Not start().Visible, 5000))
+                       End Sub)
     End Sub
 
     ''' <summary>Runs body on a new STA thread with root as the current directory, and rethrows its failure.</summary>

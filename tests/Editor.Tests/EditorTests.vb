@@ -39,34 +39,24 @@ Public Class EditorTests
 
     <Fact>
     Public Sub StartScreenListsSetsAndPreviewsThumbnail()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        Directory.CreateDirectory(Path.Combine(root, "empty"))
-        RunIn(root, Sub()
-                        Main().Show()
-                        Assert.Equal(New String() {"見本"}, Items(Main().sentaku001))
-                        Main().sentaku001.SelectedIndex = 0
-                        Assert.Equal(60, Main().sentaku002.Image.Width)
-                    End Sub)
+        CheckStartScreen(Function() Main(), Function() Main().sentaku001, Function() Main().sentaku002)
     End Sub
 
     <Fact>
     Public Sub EditOpensSettingsEntriesAndStrips()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Edit()
-                        Dim e As hyoji = Editor()
-                        Assert.True(e.Visible And Not Main().Visible)
-                        Assert.Equal("見本", e.datanamae.Text)
-                        Assert.Equal(New String() {"一0", "一1", "一2", "一3", "二0", "二1", "二2"}, Items(e.dataL))
-                        Assert.False(e.Button6.Enabled Or e.Button12.Enabled)
-                        Assert.Same(e.haikei, e.syubetsu0.Parent)
-                        Assert.Same(e.haikei2, e.ikisaki0.Parent)
-                        Assert.Equal(New Size(160, 4 * Pitch1), e.syubetsu0.Image.Size)
-                        Assert.Equal(New Size(120, 3 * Pitch2), e.ikisaki0.Image.Size)
-                        Assert.Equal(New Size(160, 40), e.haikei.Size)
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Edit()
+                           Dim e As hyoji = Editor()
+                           Assert.True(e.Visible And Not Main().Visible)
+                           Assert.Equal("見本", e.datanamae.Text)
+                           Assert.Equal(New String() {"一0", "一1", "一2", "一3", "二0", "二1", "二2"}, Items(e.dataL))
+                           Assert.False(e.Button6.Enabled Or e.Button12.Enabled)
+                           Assert.Same(e.haikei, e.syubetsu0.Parent)
+                           Assert.Same(e.haikei2, e.ikisaki0.Parent)
+                           Assert.Equal(New Size(160, 4 * Pitch1), e.syubetsu0.Image.Size)
+                           Assert.Equal(New Size(120, 3 * Pitch2), e.ikisaki0.Image.Size)
+                           Assert.Equal(New Size(160, 40), e.haikei.Size)
+                       End Sub)
     End Sub
 
     <Theory>
@@ -93,52 +83,48 @@ Public Class EditorTests
 
     <Fact>
     Public Sub SelectingAnEntryShowsItsNameCodeAndFrame()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Edit()
-                        Dim e As hyoji = Editor()
-                        e.dataL.SelectedIndex = 2
-                        Assert.Equal("一2", e.namaeH.Text)
-                        Assert.Equal(New Boolean() {True, True, False, True, True}, {e.uset.Enabled, e.dset.Enabled, e.fset.Enabled, e.oset.Enabled, e.nset.Enabled})
-                        Assert.Equal(-2 * Pitch1, e.syubetsu0.Top)
-                        e.dataL.SelectedIndex = 5
-                        Assert.Equal("二1", e.namaeH.Text)
-                        Assert.False(e.dset.Enabled)
-                        Assert.Equal(-Pitch2, e.ikisaki0.Top)
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Edit()
+                           Dim e As hyoji = Editor()
+                           e.dataL.SelectedIndex = 2
+                           Assert.Equal("一2", e.namaeH.Text)
+                           Assert.Equal(New Boolean() {True, True, False, True, True}, {e.uset.Enabled, e.dset.Enabled, e.fset.Enabled, e.oset.Enabled, e.nset.Enabled})
+                           Assert.Equal(-2 * Pitch1, e.syubetsu0.Top)
+                           e.dataL.SelectedIndex = 5
+                           Assert.Equal("二1", e.namaeH.Text)
+                           Assert.False(e.dset.Enabled)
+                           Assert.Equal(-Pitch2, e.ikisaki0.Top)
+                       End Sub)
     End Sub
 
     <Fact>
     Public Sub EntriesAreRenamedRecodedInsertedAndDeleted()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Edit()
-                        Dim e As hyoji = Editor()
-                        Dim d As data = My.MyProject.Forms.data
-                        ' Rename and recode entry 1 of section 2 (list row 5, data row 6).
-                        e.dataL.SelectedIndex = 5
-                        e.namaeH.Text = "京都"
-                        e.Button1.PerformClick()
-                        e.oset.PerformClick()
-                        Assert.Equal("京都", d.taisyoL.Items(6))
-                        Assert.Equal("o", d.jidoL.Items(6))
-                        Assert.False(e.oset.Enabled)
-                        ' Insert after entry 1 of section 1: section 1 grows to 5 entries.
-                        e.dataL.SelectedIndex = 1
-                        e.Button4.PerformClick()
-                        Assert.Equal(New String() {"一0", "一1", "新規名称１", "一2", "一3", "二0", "京都", "二2"}, Items(e.dataL))
-                        Assert.Equal("4", Fields()(7))
-                        Assert.Equal("n", d.jidoL.Items(2))
-                        ' Delete entry 0 of section 2 after confirming.
-                        e.dataL.SelectedIndex = 5
-                        Answer("Yes")
-                        e.Button27.PerformClick()
-                        Assert.Equal(New String() {"一0", "一1", "新規名称１", "一2", "一3", "京都", "二2"}, Items(e.dataL))
-                        Assert.Equal("1", Fields()(8))
-                        Assert.Equal(New String() {"u", "d", "n", "f", "o", "#ここから表示２", "o", "f"}, Items(d.jidoL))
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Edit()
+                           Dim e As hyoji = Editor()
+                           Dim d As data = My.MyProject.Forms.data
+                           ' Rename and recode entry 1 of section 2 (list row 5, data row 6).
+                           e.dataL.SelectedIndex = 5
+                           e.namaeH.Text = "京都"
+                           e.Button1.PerformClick()
+                           e.oset.PerformClick()
+                           Assert.Equal("京都", d.taisyoL.Items(6))
+                           Assert.Equal("o", d.jidoL.Items(6))
+                           Assert.False(e.oset.Enabled)
+                           ' Insert after entry 1 of section 1: section 1 grows to 5 entries.
+                           e.dataL.SelectedIndex = 1
+                           e.Button4.PerformClick()
+                           Assert.Equal(New String() {"一0", "一1", "新規名称１", "一2", "一3", "二0", "京都", "二2"}, Items(e.dataL))
+                           Assert.Equal("4", Fields()(7))
+                           Assert.Equal("n", d.jidoL.Items(2))
+                           ' Delete entry 0 of section 2 after confirming.
+                           e.dataL.SelectedIndex = 5
+                           Answer("Yes")
+                           e.Button27.PerformClick()
+                           Assert.Equal(New String() {"一0", "一1", "新規名称１", "一2", "一3", "京都", "二2"}, Items(e.dataL))
+                           Assert.Equal("1", Fields()(8))
+                           Assert.Equal(New String() {"u", "d", "n", "f", "o", "#ここから表示２", "o", "f"}, Items(d.jidoL))
+                       End Sub)
     End Sub
 
     <Fact>
@@ -193,25 +179,23 @@ Public Class EditorTests
 
     <Fact>
     Public Sub PositionMovesTheWindowsAndStoresThemOnConfirm()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Edit()
-                        Editor().Button3.PerformClick()
-                        Dim p As ichihen = Position()
-                        Assert.True(p.Visible And Not Editor().Visible)
-                        p.syuleft.Text = "20" : p.syutop.Text = "5" : p.Button3.PerformClick()
-                        p.ikileft.Text = "30" : p.ikitop.Text = "70" : p.Button4.PerformClick()
-                        Assert.Equal(New Point(30, 70), p.haikei2.Location)
-                        p.Button5.PerformClick()
-                        Assert.True(Editor().Visible And Not p.Visible)
-                        Assert.Equal(New String() {"10", "10", "10", "60"}, Fields().Skip(17).Take(4).ToArray())
-                        Editor().Button3.PerformClick()
-                        p.syuleft.Text = "20" : p.syutop.Text = "5" : p.Button3.PerformClick()
-                        p.Button2.PerformClick()
-                        Assert.True(Editor().Visible And Not p.Visible)
-                        Assert.Equal(New String() {"20", "5", "10", "60"}, Fields().Skip(17).Take(4).ToArray())
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Edit()
+                           Editor().Button3.PerformClick()
+                           Dim p As ichihen = Position()
+                           Assert.True(p.Visible And Not Editor().Visible)
+                           p.syuleft.Text = "20" : p.syutop.Text = "5" : p.Button3.PerformClick()
+                           p.ikileft.Text = "30" : p.ikitop.Text = "70" : p.Button4.PerformClick()
+                           Assert.Equal(New Point(30, 70), p.haikei2.Location)
+                           p.Button5.PerformClick()
+                           Assert.True(Editor().Visible And Not p.Visible)
+                           Assert.Equal(New String() {"10", "10", "10", "60"}, Fields().Skip(17).Take(4).ToArray())
+                           Editor().Button3.PerformClick()
+                           p.syuleft.Text = "20" : p.syutop.Text = "5" : p.Button3.PerformClick()
+                           p.Button2.PerformClick()
+                           Assert.True(Editor().Visible And Not p.Visible)
+                           Assert.Equal(New String() {"20", "5", "10", "60"}, Fields().Skip(17).Take(4).ToArray())
+                       End Sub)
     End Sub
 
     ''' <summary>A single-display set as the editor writes it is opened, changed and saved.</summary>
@@ -238,33 +222,19 @@ Public Class EditorTests
 
     <Fact>
     Public Sub BackReturnsToTheDataListAfterConfirming()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Edit()
-                        Answer("No")
-                        Editor().Button10.PerformClick()
-                        Assert.True(Editor().Visible)
-                        Answer("Yes")
-                        Editor().Button10.PerformClick()
-                        Assert.True(Main().Visible And Not Editor().Visible)
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Edit()
+                           Answer("No")
+                           Editor().Button10.PerformClick()
+                           Assert.True(Editor().Visible)
+                           Answer("Yes")
+                           Editor().Button10.PerformClick()
+                           Assert.True(Main().Visible And Not Editor().Visible)
+                       End Sub)
     End Sub
 
     <Fact>
     Public Sub QuitAsksAndYesEndsTheProgram()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Main().Show()
-                        Dim asked As New List(Of String)
-                        Answer("No", asked)
-                        Main().Button2.PerformClick()
-                        Assert.Equal(New String() {"終了"}, asked.ToArray())
-                        Assert.True(Main().Visible)
-                        Answer("Yes")
-                        Main().Button2.PerformClick()
-                        Assert.True(Pump(Function() Main().IsDisposed Or Not Main().Visible, 5000))
-                    End Sub)
+        CheckQuit(Function() Main(), Function() Main().Button2)
     End Sub
 End Class

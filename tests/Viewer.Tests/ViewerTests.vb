@@ -40,15 +40,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub StartScreenListsSetsAndPreviewsThumbnail()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        Directory.CreateDirectory(Path.Combine(root, "empty"))
-        RunIn(root, Sub()
-                        Main().Show()
-                        Assert.Equal(New String() {"見本"}, Main().sentaku001.Items.Cast(Of String)().ToArray())
-                        Main().sentaku001.SelectedIndex = 0
-                        Assert.Equal(60, Main().sentaku002.Image.Width)
-                    End Sub)
+        CheckStartScreen(Function() Main(), Function() Main().sentaku001, Function() Main().sentaku002)
     End Sub
 
     <Fact>
@@ -134,15 +126,13 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub MinimiseFoldsThePanelAndRestoresIt()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Open()
-                        Panel().saisyo.PerformClick()
-                        Assert.Equal(Tuple.Create("元に戻す", 64, 0, 0), Tuple.Create(Panel().saisyo.Text, Panel().Height, Panel().saisyo.Top, Panel().Button2.Top))
-                        Panel().saisyo.PerformClick()
-                        Assert.Equal(Tuple.Create("最小化", 200, 134, 134), Tuple.Create(Panel().saisyo.Text, Panel().Height, Panel().saisyo.Top, Panel().Button2.Top))
-                    End Sub)
+        RunInSampleSet(Sub()
+                           Open()
+                           Panel().saisyo.PerformClick()
+                           Assert.Equal(Tuple.Create("元に戻す", 64, 0, 0), Tuple.Create(Panel().saisyo.Text, Panel().Height, Panel().saisyo.Top, Panel().Button2.Top))
+                           Panel().saisyo.PerformClick()
+                           Assert.Equal(Tuple.Create("最小化", 200, 134, 134), Tuple.Create(Panel().saisyo.Text, Panel().Height, Panel().saisyo.Top, Panel().Button2.Top))
+                       End Sub)
     End Sub
 
     <Fact>
@@ -170,18 +160,6 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub QuitAsksAndYesEndsTheProgram()
-        Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "udfo", "udf")
-        RunIn(root, Sub()
-                        Main().Show()
-                        Dim asked As New List(Of String)
-                        Answer("No", asked)
-                        Main().Button2.PerformClick()
-                        Assert.Equal(New String() {"終了"}, asked.ToArray())
-                        Assert.True(Main().Visible)
-                        Answer("Yes")
-                        Main().Button2.PerformClick()
-                        Assert.True(Pump(Function() Main().IsDisposed Or Not Main().Visible, 5000))
-                    End Sub)
+        CheckQuit(Function() Main(), Function() Main().Button2)
     End Sub
 End Class
