@@ -29,7 +29,8 @@ Public Module SignSet
 
     ''' <summary>
     ''' Writes folder\mmains.csv in Shift-JIS with entries named 一0.., 二0.. and the given codes
-    ''' (one letter each; fields 7 and 8 follow their counts), and the strips, thumbnail, overlays and background it names.
+    ''' (one letter each; fields 7 and 8 follow their counts), and the strips, thumbnail, overlays
+    ''' and background it names.
     ''' </summary>
     Public Function MakeSet(ByVal root As String, ByVal folder As String, ByVal header As String, ByVal codes1 As String, ByVal codes2 As String) As String
         Dim dir As String = Path.Combine(root, folder)
@@ -48,7 +49,7 @@ Public Module SignSet
         File.WriteAllText(Path.Combine(dir, "mmains.csv"), String.Join(vbCrLf, lines) & vbCrLf, Encoding.GetEncoding(932))
         Dim gap As Integer = CInt(f(14))
         WriteStrip(Path.Combine(dir, "makuga1.bmp"), CInt(f(10)), CInt(f(9)), gap, codes1.Length)
-        WriteStrip(Path.Combine(dir, "makuga2.bmp"), CInt(f(12)), CInt(f(11)), gap, Math.Max(codes2.Length, 1))
+        WriteStrip(Path.Combine(dir, "makuga2.bmp"), CInt(f(12)), CInt(f(11)), gap, codes2.Length)
         WriteStrip(Path.Combine(dir, "mado1.bmp"), CInt(f(10)), CInt(f(9)), 0, 1)
         WriteStrip(Path.Combine(dir, "mado2.bmp"), CInt(f(12)), CInt(f(11)), 0, 1)
         WriteStrip(Path.Combine(dir, "haikei.bmp"), 400, 140, 0, 1)
@@ -124,7 +125,8 @@ Public Module SignSet
                        End Sub)
     End Sub
 
-    ''' <summary>Runs body on a new STA thread with root as the current directory, and rethrows its failure.</summary>
+    ''' <summary>Runs body on a new STA thread with root as the current directory, rethrows its failure and
+    ''' removes root.</summary>
     Public Sub RunIn(ByVal root As String, ByVal body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
@@ -147,6 +149,8 @@ Public Module SignSet
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        Directory.Delete(root, True)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 

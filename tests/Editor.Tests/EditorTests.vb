@@ -212,12 +212,12 @@ Public Class EditorTests
                         Answer("OK", shown)
                         Editor().Button11.PerformClick()
                         Assert.Equal(New String() {"保存完了！"}, shown.ToArray())
+                        Assert.Equal(New String() {
+                            WithField(SplitHeader, 6, "0"),
+                            "各駅停車,u", "一1,d", "一2,f", "一3,o",
+                            "#ここから表示２,#ここから表示２",
+                            "二0,u", "二1,d", "二2,f"}, File.ReadAllLines(dir & "mmains.csv", Encoding.GetEncoding(932)))
                     End Sub)
-        Assert.Equal(New String() {
-            WithField(SplitHeader, 6, "0"),
-            "各駅停車,u", "一1,d", "一2,f", "一3,o",
-            "#ここから表示２,#ここから表示２",
-            "二0,u", "二1,d", "二2,f"}, File.ReadAllLines(dir & "mmains.csv", Encoding.GetEncoding(932)))
     End Sub
 
     <Fact>
