@@ -14,6 +14,10 @@ Public Module SignSet
     ''' <summary>A split set (type 1, motion 1): 4 entries of 40x160 on strip 1, 3 of 30x120 on strip 2, gap 2.</summary>
     Public Const SplitHeader As String = "見本,thumb.bmp,01a,0,0,n,1,3,2,40,160,30,120,1,2,0,1,10,10,10,60,0,0"
 
+    ' Strip pitches of SplitHeader: frame height + gap.
+    Public Const Pitch1 As Integer = 42
+    Public Const Pitch2 As Integer = 32
+
     ''' <summary>Returns the header with field index = value.</summary>
     Public Function WithField(ByVal header As String, ByVal index As Integer, ByVal value As String) As String
         Dim f() As String = header.Split(","c)

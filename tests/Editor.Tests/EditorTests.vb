@@ -6,10 +6,6 @@ Imports 幕クル編集用
 
 Public Class EditorTests
 
-    ' Strip pitches of SplitHeader: frame height + gap.
-    Const Pitch1 As Integer = 42
-    Const Pitch2 As Integer = 32
-
     Private Shared Function Main() As mainga
         Return My.MyProject.Forms.mainga
     End Function
@@ -23,7 +19,7 @@ Public Class EditorTests
     End Function
 
     Private Shared Function Fields() As String()
-        Return My.MyProject.Forms.data.meinL.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
+        Return Items(My.MyProject.Forms.data.meinL)
     End Function
 
     Private Shared Function Items(ByVal list As ListBox) As String()

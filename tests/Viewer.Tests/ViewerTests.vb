@@ -5,10 +5,6 @@ Imports makuapri
 
 Public Class ViewerTests
 
-    ' Strip pitches of SplitHeader: frame height + gap.
-    Const Pitch1 As Integer = 42
-    Const Pitch2 As Integer = 32
-
     Private Shared Function Main() As mainga
         Return My.MyProject.Forms.mainga
     End Function
