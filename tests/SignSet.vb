@@ -54,8 +54,9 @@ Public Module SignSet
         Dim gap As Integer = CInt(f(14))
         WriteStrip(Path.Combine(dir, "makuga1.bmp"), CInt(f(10)), CInt(f(9)), gap, codes1.Length)
         WriteStrip(Path.Combine(dir, "makuga2.bmp"), CInt(f(12)), CInt(f(11)), gap, codes2.Length)
-        WriteStrip(Path.Combine(dir, "mado1.bmp"), CInt(f(10)), CInt(f(9)), 0, 1)
-        WriteStrip(Path.Combine(dir, "mado2.bmp"), CInt(f(12)), CInt(f(11)), 0, 1)
+        ' The overlays are white with a black bar of 4 rows along the bottom.
+        WriteStrip(Path.Combine(dir, "mado1.bmp"), CInt(f(10)), CInt(f(9)) - 4, 4, 1)
+        WriteStrip(Path.Combine(dir, "mado2.bmp"), CInt(f(12)), CInt(f(11)) - 4, 4, 1)
         WriteStrip(Path.Combine(dir, "haikei.bmp"), 400, 140, 0, 1)
         If f(1) <> "n" Then WriteStrip(Path.Combine(dir, f(1)), 60, 40, 0, 1)
         Return dir & Path.DirectorySeparatorChar
@@ -63,7 +64,7 @@ Public Module SignSet
 
     ''' <summary>
     ''' Writes an 8-bit indexed BMP of frames stacked top to bottom, frame i in palette colour i + 1
-    ''' and the gaps in colour 0 (black).
+    ''' (colour 1 is white) and the gaps in colour 0 (black).
     ''' </summary>
     Public Sub WriteStrip(ByVal file As String, ByVal width As Integer, ByVal frameHeight As Integer, ByVal gap As Integer, ByVal frames As Integer)
         Dim height As Integer = frames * (frameHeight + gap)
@@ -77,7 +78,11 @@ Public Module SignSet
             w.Write(CShort(1)) : w.Write(CShort(8))
             w.Write(0) : w.Write(stride * height) : w.Write(2835) : w.Write(2835) : w.Write(256) : w.Write(0)
             For c As Integer = 0 To 255
-                w.Write(CByte((c * 97) Mod 256)) : w.Write(CByte((c * 53) Mod 256)) : w.Write(CByte(If(c = 0, 0, 255 - c))) : w.Write(CByte(0))
+                If c = 1 Then
+                    w.Write(New Byte() {255, 255, 255, 0})
+                Else
+                    w.Write(CByte((c * 97) Mod 256)) : w.Write(CByte((c * 53) Mod 256)) : w.Write(CByte(If(c = 0, 0, 255 - c))) : w.Write(CByte(0))
+                End If
             Next
             For y As Integer = height - 1 To 0 Step -1
                 Dim row(stride - 1) As Byte
@@ -209,6 +214,13 @@ Public Module SignSet
                                Next
                            End Sub
         t.Start()
+    End Sub
+
+    ''' <summary>A shown window overlay is see-through where mado*.bmp is white and opaque on its black bar.</summary>
+    Public Sub CheckOverlay(ByVal overlay As Image)
+        Dim b As Bitmap = CType(overlay, Bitmap)
+        Assert.Equal(0, b.GetPixel(0, 0).A)
+        Assert.Equal(255, b.GetPixel(0, b.Height - 1).A)
     End Sub
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)

@@ -445,7 +445,7 @@ Partial Public Class hyoji
         Dim filename As String
         filename = data.fdpass.Text + "mado1.bmp"
         If My.Computer.FileSystem.FileExists(filename) Then
-            Dim bmp As New System.Drawing.Bitmap(filename)
+            Dim bmp As New System.Drawing.Bitmap(Image.FromFile(filename))
             ' White pixels become transparent, so the window overlay shows the strip behind it.
             bmp.MakeTransparent(System.Drawing.Color.White)
             ichihen.haikeiA.Image = bmp
@@ -479,7 +479,7 @@ Partial Public Class hyoji
         Dim filename As String
         filename = data.fdpass.Text + "mado2.bmp"
         If My.Computer.FileSystem.FileExists(filename) Then
-            Dim bmp As New System.Drawing.Bitmap(filename)
+            Dim bmp As New System.Drawing.Bitmap(Image.FromFile(filename))
             bmp.MakeTransparent(System.Drawing.Color.White)
             ichihen.haikeiB.Image = bmp
             ichihen.haikeiB.Show()

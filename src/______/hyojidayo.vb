@@ -258,7 +258,7 @@ Partial Public Class hyoji
             ' A missing overlay file only hides that overlay and does not stop the reload.
             If lastpicA = "1" Then
                 If My.Computer.FileSystem.FileExists(imageName) Then
-                    Dim pictA As New Bitmap(imageName)
+                    Dim pictA As New Bitmap(System.Drawing.Image.FromFile(imageName))
                     ' White becomes transparent so the sign picture under the overlay shows
                     ' through.
                     pictA.MakeTransparent(System.Drawing.Color.White)
@@ -295,7 +295,7 @@ Partial Public Class hyoji
             imageName = data.fdpass.Text & "mado1.bmp"
             If lastpicA = "1" Then
                 If My.Computer.FileSystem.FileExists(imageName) Then
-                    Dim pictA As New Bitmap(imageName)
+                    Dim pictA As New Bitmap(System.Drawing.Image.FromFile(imageName))
                     pictA.MakeTransparent(System.Drawing.Color.White)
                     ichihen.haikeiA.Image = pictA
                     ichihen.haikeiA.Show()
@@ -309,7 +309,7 @@ Partial Public Class hyoji
             imageName = data.fdpass.Text & "mado2.bmp"
             If lastpicB = "1" Then
                 If My.Computer.FileSystem.FileExists(imageName) Then
-                    Dim pictB As New Bitmap(imageName)
+                    Dim pictB As New Bitmap(System.Drawing.Image.FromFile(imageName))
                     pictB.MakeTransparent(System.Drawing.Color.White)
                     ichihen.haikeiB.Image = pictB
                     ichihen.haikeiB.Show()

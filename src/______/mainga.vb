@@ -235,7 +235,7 @@ Public Class mainga
 
         If haikei2 = "1" Then
             Dim wkx1 As Bitmap
-            wkx1 = New Bitmap(wk1)
+            wkx1 = New Bitmap(Image.FromFile(wk1))
             ' Pure white pixels become transparent, so only the non-white parts of the window
             ' image cover the strip.
             wkx1.MakeTransparent(Color.White)
@@ -309,7 +309,7 @@ Public Class mainga
             wk1 = "" + list002.Items(meinfile) + "mado2.bmp"
             If haikei2 = "1" Then
                 Dim wkx2 As Bitmap
-                wkx2 = New Bitmap(wk1)
+                wkx2 = New Bitmap(Image.FromFile(wk1))
                 wkx2.MakeTransparent(Color.White)
                 ichihen.haikeiB.Image = wkx2
                 ichihen.haikeiB.Show()
@@ -743,7 +743,7 @@ Public Class mainga
                 ' A missing mado1.bmp leaves haikeiA as it was.
                 If My.Computer.FileSystem.FileExists(wk1) = True Then
                     Dim wkx1 As Bitmap
-                    wkx1 = New Bitmap(wk1)
+                    wkx1 = New Bitmap(Image.FromFile(wk1))
                     wkx1.MakeTransparent(Color.White)
                     ichihen.haikeiA.Image = wkx1
                     ichihen.haikeiA.Show()
@@ -968,7 +968,7 @@ A002:
             If haikei2 = "1" Then
                 If My.Computer.FileSystem.FileExists(wk1) = True Then
                     Dim wkx1 As Bitmap
-                    wkx1 = New Bitmap(wk1)
+                    wkx1 = New Bitmap(Image.FromFile(wk1))
                     wkx1.MakeTransparent(Color.White)
                     ichihen.haikeiA.Image = wkx1
                     ichihen.haikeiA.Show()
@@ -1055,7 +1055,7 @@ A002:
 
                     If My.Computer.FileSystem.FileExists(wk1) = True Then
                         Dim wkx1 As Bitmap
-                        wkx1 = New Bitmap(wk1)
+                        wkx1 = New Bitmap(Image.FromFile(wk1))
                         wkx1.MakeTransparent(Color.White)
                         ichihen.haikeiB.Image = wkx1
                         ichihen.haikeiB.Show()

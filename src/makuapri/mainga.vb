@@ -259,7 +259,7 @@ Public Class mainga
         ' White pixels of the window image become transparent so the strip shows through.
         If aty = "1" Then
             'Make transparent
-            Dim imgbitmap As New Bitmap(hosoku)
+            Dim imgbitmap As New Bitmap(System.Drawing.Image.FromFile(hosoku))
             imgbitmap.MakeTransparent(Color.White)
             hyoji.haikeiA.Image = imgbitmap
             hyoji.haikeiA.Show()
@@ -311,7 +311,7 @@ Public Class mainga
             hosoku = list002.Items(rain) + "mado2.bmp"
             If aty = "1" Then
 
-                Dim imgbitmap As New Bitmap(hosoku)
+                Dim imgbitmap As New Bitmap(System.Drawing.Image.FromFile(hosoku))
                 imgbitmap.MakeTransparent(Color.White)
                 hyoji.haikeiB.Image = imgbitmap
 

@@ -59,6 +59,7 @@ Public Class ViewerTests
                         Assert.Equal(New Point(0, Pitch1), d.haikeiA.Location)
                         Assert.True(d.haikeiA.Visible And d.haikeiB.Visible)
                         Assert.Equal(New Point(0, 2 * Pitch2), d.haikeiB.Location)
+                        CheckOverlay(d.haikeiA.Image) : CheckOverlay(d.haikeiB.Image)
                         Assert.Equal(New String() {"一0", "一1", "一2", "一3"}, Panel().syubetu00.Items.Cast(Of String)().ToArray())
                         Assert.Equal(New String() {"二0", "二1", "二2"}, Panel().ikisaki00.Items.Cast(Of String)().ToArray())
                     End Sub)
