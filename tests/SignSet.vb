@@ -105,16 +105,20 @@ Public Module SignSet
 
     ''' <summary>
     ''' The start screen of either program, started among a set and a folder without one, lists only
-    ''' the set's name and previews its thumbnail when it is chosen.
+    ''' the sets' names and previews a thumbnail when it is chosen; a set without one (field 1 n) keeps the
+    ''' earlier preview.
     ''' </summary>
     Public Sub CheckStartScreen(ByVal start As Func(Of Form), ByVal names As Func(Of ListBox), ByVal preview As Func(Of PictureBox))
         Dim root As String = NewRoot()
         MakeSet(root, "a", SplitHeader, "udfo", "udf")
+        MakeSet(root, "b", WithField(WithField(SplitHeader, 0, "無し"), 1, "n"), "udfo", "udf")
         Directory.CreateDirectory(Path.Combine(root, "empty"))
         RunIn(root, Sub()
                         start().Show()
-                        Assert.Equal(New String() {"見本"}, names().Items.Cast(Of String)().ToArray())
-                        names().SelectedIndex = 0
+                        Assert.Equal(New String() {"無し", "見本"}, names().Items.Cast(Of String)().OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
+                        names().SelectedIndex = names().Items.IndexOf("見本")
+                        Assert.Equal(60, preview().Image.Width)
+                        names().SelectedIndex = names().Items.IndexOf("無し")
                         Assert.Equal(60, preview().Image.Width)
                     End Sub)
     End Sub

@@ -168,6 +168,8 @@ Public Class mainga
 
             ' Image.FromFile keeps the file open until the image is disposed.
             ichihen.haikeiPic.Image = Image.FromFile(wk1)
+        Else
+            ichihen.haikeiPic.Image = Nothing
         End If
 
         ' Val gives 0 for text that does not start with a number, so a bad offset places the panel
@@ -387,6 +389,8 @@ Public Class mainga
         If wk2 <> "n" Then
             wk2 = data.fdpass.Text & wk2
             hyoji.samga.Image = Image.FromFile(wk2)
+        Else
+            hyoji.samga.Image = Nothing
         End If
 
         wk4 = data.meinL.Items(3)
@@ -649,7 +653,8 @@ Public Class mainga
                 If My.Computer.FileSystem.FileExists(wk1) = True Then
                     ichihen.haikeiPic.Image = Image.FromFile(wk1)
                 End If
-
+            Else
+                ichihen.haikeiPic.Image = Nothing
             End If
 
             yoko = data.meinL.Items(17)
@@ -902,7 +907,8 @@ A002:
                 If My.Computer.FileSystem.FileExists(wk1) = True Then
                     ichihen.haikeiPic.Image = Image.FromFile(wk1)
                 End If
-
+            Else
+                ichihen.haikeiPic.Image = Nothing
             End If
 
             yoko = data.meinL.Items(17)

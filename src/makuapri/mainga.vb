@@ -102,7 +102,9 @@ Public Class mainga
 
 
         tn = pic001.Items(ss)
-        sentaku002.Image = System.Drawing.Image.FromFile(tn)
+        If My.Computer.FileSystem.FileExists(tn) = True Then
+            sentaku002.Image = System.Drawing.Image.FromFile(tn)
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -388,7 +390,9 @@ Public Class mainga
 
 
         tn = pic001.Items(ss)
-        sentaku002.Image = System.Drawing.Image.FromFile(tn)
+        If My.Computer.FileSystem.FileExists(tn) = True Then
+            sentaku002.Image = System.Drawing.Image.FromFile(tn)
+        End If
     End Sub
 
 End Class

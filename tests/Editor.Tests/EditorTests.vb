@@ -67,8 +67,12 @@ Public Class EditorTests
         Directory.CreateDirectory(folder)
         WriteStrip(Path.Combine(folder, "makuga1.bmp"), 30, 30, 0, 3)
         WriteStrip(Path.Combine(folder, "makuga2.bmp"), 30, 30, 0, 3)
+        ' A single set with background and thumbnail is edited first; its pictures must not stay.
+        MakeSet(root, "a", WithField(WithField(SplitHeader, 5, "y"), 6, "0"), "udfo", "udf")
         RunIn(root, Sub()
-                        Main().Show()
+                        Edit()
+                        Answer("Yes")
+                        Editor().Button10.PerformClick()
                         AnswerFolder(folder)
                         If split Then Main().Button5.PerformClick() Else Main().Button4.PerformClick()
                         Assert.True(Editor().Visible And Not Main().Visible)
@@ -77,6 +81,8 @@ Public Class EditorTests
                         Assert.Equal(If(split, "1", "0"), Fields()(6))
                         Assert.Equal(New String() {"表示１－１", "表示１－２", "表示１－３", "表示２－１", "表示２－２", "表示２－３"}, Items(Editor().dataL))
                         Assert.Equal(split, Editor().ikisaki0.Image IsNot Nothing)
+                        Assert.Null(Position().haikeiPic.Image)
+                        Assert.Null(Editor().samga.Image)
                     End Sub)
     End Sub
 
@@ -220,16 +226,24 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub BackReturnsToTheDataListAfterConfirming()
-        RunInSampleSet(Sub()
-                           Edit()
-                           Answer("No")
-                           Editor().Button10.PerformClick()
-                           Assert.True(Editor().Visible)
-                           Answer("Yes")
-                           Editor().Button10.PerformClick()
-                           Assert.True(Main().Visible And Not Editor().Visible)
-                       End Sub)
+    Public Sub BackReturnsToTheDataListAfterConfirmingAndAnotherSetOpensCleanly()
+        Dim root As String = NewRoot()
+        MakeSet(root, "a", WithField(SplitHeader, 5, "y"), "udfo", "udf")
+        MakeSet(root, "b", WithField(WithField(SplitHeader, 0, "無し"), 1, "n"), "udfo", "udf")
+        RunIn(root, Sub()
+                        Edit()
+                        Assert.NotNull(Position().haikeiPic.Image)
+                        Assert.NotNull(Editor().samga.Image)
+                        Answer("No")
+                        Editor().Button10.PerformClick()
+                        Assert.True(Editor().Visible)
+                        Answer("Yes")
+                        Editor().Button10.PerformClick()
+                        Assert.True(Main().Visible And Not Editor().Visible)
+                        Edit("無し")
+                        Assert.Null(Position().haikeiPic.Image)
+                        Assert.Null(Editor().samga.Image)
+                    End Sub)
     End Sub
 
     <Fact>
