@@ -105,22 +105,29 @@ Public Module SignSet
 
     ''' <summary>
     ''' The start screen of either program, started among a set and a folder without one, lists only
-    ''' the sets' names and previews a thumbnail when it is chosen; a set without one (field 1 n) keeps the
-    ''' earlier preview.
+    ''' the sets' names, once even after another scan, and previews a thumbnail when it is chosen; a set
+    ''' without one (field 1 n) keeps the earlier preview. With no set listed, confirming opens nothing.
     ''' </summary>
-    Public Sub CheckStartScreen(ByVal start As Func(Of Form), ByVal names As Func(Of ListBox), ByVal preview As Func(Of PictureBox))
+    Public Sub CheckStartScreen(ByVal start As Func(Of Form), ByVal names As Func(Of ListBox), ByVal preview As Func(Of PictureBox), ByVal scan As Func(Of Button), ByVal confirm As Func(Of Button))
         Dim root As String = NewRoot()
         MakeSet(root, "a", SplitHeader, "udfo", "udf")
         MakeSet(root, "b", WithField(WithField(SplitHeader, 0, "無し"), 1, "n"), "udfo", "udf")
         Directory.CreateDirectory(Path.Combine(root, "empty"))
         RunIn(root, Sub()
                         start().Show()
+                        scan().PerformClick()
                         Assert.Equal(New String() {"無し", "見本"}, names().Items.Cast(Of String)().OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
                         names().SelectedIndex = names().Items.IndexOf("見本")
                         Assert.Equal(60, preview().Image.Width)
                         names().SelectedIndex = names().Items.IndexOf("無し")
                         Assert.Equal(60, preview().Image.Width)
                     End Sub)
+        RunIn(NewRoot(), Sub()
+                             start().Show()
+                             confirm().PerformClick()
+                             Pump(Function() False, 500)
+                             Assert.True(start().Visible)
+                         End Sub)
     End Sub
 
     ''' <summary>終了 on the start screen of either program asks first; No keeps it, Yes ends the program.</summary>

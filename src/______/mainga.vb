@@ -19,7 +19,7 @@ Public Class mainga
     End Sub
     ''' <summary>
     ''' Checks each subfolder of the current directory for mmains.csv and adds every one found to
-    ''' the parallel lists. ClearSelected only clears the selection, so items listed earlier remain.
+    ''' the parallel lists, which are emptied first.
     ''' </summary>
     Sub filechk()
         Dim ichiren As String
@@ -27,6 +27,11 @@ Public Class mainga
 
         'まず最初にファイルを全部クリア'
         Me.forda1.ClearSelected()
+        Me.forda1.Items.Clear()
+        Me.list001.Items.Clear()
+        Me.list002.Items.Clear()
+        Me.pic001.Items.Clear()
+        Me.sentaku001.Items.Clear()
 
 
         Dim pass001 As String
@@ -51,7 +56,7 @@ Public Class mainga
 
         Dim sux001 As Integer
         For sux001 = 0 To sux - 1
-            ' Items 0 to sux - 1 are this scan's folders only if forda1 was empty beforehand.
+            ' Items 0 to sux - 1 are this scan's folders, as forda1 was emptied above.
             pass002 = pass001 & IO.Path.DirectorySeparatorChar & forda1.Items(sux001) & IO.Path.DirectorySeparatorChar & "mmains.csv"
             pass003 = pass001 & IO.Path.DirectorySeparatorChar & forda1.Items(sux001) & IO.Path.DirectorySeparatorChar
             text001.Text = pass002
@@ -83,9 +88,8 @@ Public Class mainga
                 namae = pwk1(0)
                 ichiren = pwk1(1)
 
-                ' sux2 indexes the entry just added only while list002 was empty when the scan
-                ' began. list001, list002, pic001 and sentaku001 must stay in step so that one
-                ' selected index addresses all four.
+                ' sux2 indexes the entry just added. list001, list002, pic001 and sentaku001 must
+                ' stay in step so that one selected index addresses all four.
                 pass003 = list002.Items(sux2) & ichiren
                 pic001.Items.Add(pass003)
 
@@ -134,9 +138,9 @@ Public Class mainga
 
         ' rain01 carries the sentaku001 index as text and is converted implicitly. It starts at
         ' "0", so with nothing selected yet the first data set opens. Non-numeric text throws, and
-        ' an index at or past the list count throws below.
+        ' with no data set listed nothing opens.
         meinfile = rain01.Text
-        If meinfile < 0 Then
+        If meinfile < 0 Or meinfile >= list001.Items.Count Then
             Exit Sub
         End If
 

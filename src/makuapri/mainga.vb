@@ -15,6 +15,11 @@ Public Class mainga
 
         'リストボックスのクリア
         forda1.ClearSelected()
+        forda1.Items.Clear()
+        list001.Items.Clear()
+        list002.Items.Clear()
+        pic001.Items.Clear()
+        sentaku001.Items.Clear()
 
         Dim folpath, folname, picpath As String
         Dim i As Integer
@@ -124,6 +129,9 @@ Public Class mainga
 
         Dim kensu As Integer
         Dim dosa As Integer
+
+        ' With no sign listed at the index nothing opens, and the display's timers keep their lists.
+        If rain01.Text >= list001.Items.Count Then Exit Sub
 
         ' These lists are cleared so that confirming again does not add to the earlier entries.
         hyoji.Llist1.Items.Clear()

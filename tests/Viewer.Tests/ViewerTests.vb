@@ -36,7 +36,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub StartScreenListsSetsAndPreviewsThumbnail()
-        CheckStartScreen(Function() Main(), Function() Main().sentaku001, Function() Main().sentaku002)
+        CheckStartScreen(Function() Main(), Function() Main().sentaku001, Function() Main().sentaku002, Function() Main().Button1, Function() Main().Button3)
     End Sub
 
     <Fact>
