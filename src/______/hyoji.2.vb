@@ -316,8 +316,10 @@ Partial Public Class hyoji
         Dim hennamae As String
         Dim itival As Integer
         Dim itival6 As Integer
-        ' The index comes from select1 before any list is changed.
+        ' The index comes from select1 before any list is changed. With no row selected it is -1
+        ' and nothing is renamed.
         itival = CInt(select1.Text)
+        If itival < 0 Then Exit Sub
         Dim ichishu As Integer
         Dim ichihyouji As Integer
         ichishu = data.meinL.Items(6)
@@ -428,9 +430,12 @@ Partial Public Class hyoji
         Dim itival2 As Integer
         itival2 = data.meinL.Items(7)
         ' When the selection is on the first side, meinL(4) is used as the frame index for the
-        ' second strip. Otherwise select1 is used as the index unchanged.
+        ' second strip. Otherwise the position after the boundary is used, as in the selection
+        ' handler.
         If itival <= itival2 Then
             itival = data.meinL.Items(4)
+        Else
+            itival = itival - itival2 - 1
         End If
         itival2 = data.meinL.Items(11)
         itival2 = itival2 + data.meinL.Items(14)
@@ -448,6 +453,7 @@ Partial Public Class hyoji
             Dim bmp As New System.Drawing.Bitmap(Image.FromFile(filename))
             ' White pixels become transparent, so the window overlay shows the strip behind it.
             bmp.MakeTransparent(System.Drawing.Color.White)
+            If ichihen.haikeiA.Image IsNot Nothing Then ichihen.haikeiA.Image.Dispose()
             ichihen.haikeiA.Image = bmp
             ichihen.haikeiA.Show()
         Else
@@ -481,6 +487,7 @@ Partial Public Class hyoji
         If My.Computer.FileSystem.FileExists(filename) Then
             Dim bmp As New System.Drawing.Bitmap(Image.FromFile(filename))
             bmp.MakeTransparent(System.Drawing.Color.White)
+            If ichihen.haikeiB.Image IsNot Nothing Then ichihen.haikeiB.Image.Dispose()
             ichihen.haikeiB.Image = bmp
             ichihen.haikeiB.Show()
         Else
@@ -516,6 +523,7 @@ Partial Public Class hyoji
 
         savegx = data.fdpass.Text + "haikei.bmp"
         If My.Computer.FileSystem.FileExists(savegx) Then
+            If ichihen.haikeiPic.Image IsNot Nothing Then ichihen.haikeiPic.Image.Dispose()
             ichihen.haikeiPic.Image = Image.FromFile(savegx)
         Else
             MessageBox.Show("このフォルダには背景画像「" & "haikei.bmp" & "」がありません。", "あっ", MessageBoxButtons.OK, MessageBoxIcon.Information)

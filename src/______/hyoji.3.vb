@@ -158,6 +158,7 @@ Partial Public Class hyoji
 
                 data.meinL.Items.RemoveAt(1)
                 data.meinL.Items.Insert(1, samu0)
+                If samga.Image IsNot Nothing Then samga.Image.Dispose()
                 samga.Image = Image.FromFile(j2)    '画像表示
             Else
                 MessageBox.Show(samu0 & "という画像がありません", _
@@ -790,6 +791,7 @@ Partial Public Class hyoji
         Dim kakuno2 As Integer
 
         kakuno2 = data.meinL.Items(7)
+        If Not IsNumeric(select1.Text) OrElse select1.Text < 0 OrElse select1.Text >= dataL.Items.Count Then Exit Sub
         point3 = select1.Text
 
         ' Hidden entries use the +1 offset into jidoL, as in insert and delete.

@@ -11,8 +11,8 @@ Partial Public Class hyoji
         Dim jidou As String
         Dim tyuukan As Integer
         Dim jidouA As Integer = data.meinL.Items.Item(7)
-        ' CInt throws if the box is empty or not numeric. RemoveAt throws if the adjusted index is
-        ' past the end of jidoL. Nothing here catches either one.
+        ' Nothing is stored unless select1 holds a row of dataL; it is -1 with no row selected.
+        If Not IsNumeric(select1.Text) OrElse select1.Text < 0 OrElse select1.Text >= dataL.Items.Count Then Exit Sub
         tyuukan = CInt(select1.Text)
         ' Positions after the value in meinL item 7 are shifted by one in jidoL, so slot jidouA +
         ' 1 is never written by these buttons. For example, with jidouA = 3, entering 3 writes
@@ -73,6 +73,7 @@ Partial Public Class hyoji
         Dim jidou As String
         Dim tyuukan As Integer
         Dim jidouA As Integer = data.meinL.Items.Item(7)
+        If Not IsNumeric(select1.Text) OrElse select1.Text < 0 OrElse select1.Text >= dataL.Items.Count Then Exit Sub
         tyuukan = CInt(select1.Text)
         If jidouA < tyuukan Then
             tyuukan += 1
@@ -126,6 +127,7 @@ Partial Public Class hyoji
         Dim jidou As String
         Dim tyuukan As Integer
         Dim jidouA As Integer = data.meinL.Items.Item(7)
+        If Not IsNumeric(select1.Text) OrElse select1.Text < 0 OrElse select1.Text >= dataL.Items.Count Then Exit Sub
         tyuukan = CInt(select1.Text)
         If jidouA < tyuukan Then
             tyuukan += 1
@@ -179,6 +181,7 @@ Partial Public Class hyoji
         Dim jidou As String
         Dim tyuukan As Integer
         Dim jidouA As Integer = data.meinL.Items.Item(7)
+        If Not IsNumeric(select1.Text) OrElse select1.Text < 0 OrElse select1.Text >= dataL.Items.Count Then Exit Sub
         tyuukan = CInt(select1.Text)
         If jidouA < tyuukan Then
             tyuukan += 1
@@ -243,9 +246,11 @@ Partial Public Class hyoji
             ' one.
             imageName = data.fdpass.Text & "makuga1.bmp"
             If My.Computer.FileSystem.FileExists(imageName) Then
+                If ichihen.syubetsu0.Image IsNot Nothing Then ichihen.syubetsu0.Image.Dispose()
                 ichihen.syubetsu0.Image = System.Drawing.Image.FromFile(imageName)
                 ' Each PictureBox gets its own Image from a separate FromFile call. Image.FromFile
                 ' keeps the file open for as long as the image lives.
+                If syubetsu0.Image IsNot Nothing Then syubetsu0.Image.Dispose()
                 syubetsu0.Image = System.Drawing.Image.FromFile(imageName)
             Else
                 System.Windows.Forms.MessageBox.Show("このフォルダには幕の画像「makuga1.bmp」がありません。", "あっ", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -262,6 +267,7 @@ Partial Public Class hyoji
                     ' White becomes transparent so the sign picture under the overlay shows
                     ' through.
                     pictA.MakeTransparent(System.Drawing.Color.White)
+                    If ichihen.haikeiA.Image IsNot Nothing Then ichihen.haikeiA.Image.Dispose()
                     ichihen.haikeiA.Image = pictA
                     ichihen.haikeiA.Show()
                 Else
@@ -275,7 +281,9 @@ Partial Public Class hyoji
         Else
             imageName = data.fdpass.Text & "makuga1.bmp"
             If My.Computer.FileSystem.FileExists(imageName) Then
+                If ichihen.syubetsu0.Image IsNot Nothing Then ichihen.syubetsu0.Image.Dispose()
                 ichihen.syubetsu0.Image = System.Drawing.Image.FromFile(imageName)
+                If syubetsu0.Image IsNot Nothing Then syubetsu0.Image.Dispose()
                 syubetsu0.Image = System.Drawing.Image.FromFile(imageName)
             Else
                 System.Windows.Forms.MessageBox.Show("このフォルダには幕の画像「makuga1.bmp」がありません。", "あっ", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -283,7 +291,9 @@ Partial Public Class hyoji
             End If
             imageName = data.fdpass.Text & "makuga2.bmp"
             If My.Computer.FileSystem.FileExists(imageName) Then
+                If ikisaki0.Image IsNot Nothing Then ikisaki0.Image.Dispose()
                 ikisaki0.Image = System.Drawing.Image.FromFile(imageName)
+                If ichihen.ikisaki0.Image IsNot Nothing Then ichihen.ikisaki0.Image.Dispose()
                 ichihen.ikisaki0.Image = System.Drawing.Image.FromFile(imageName)
             Else
                 System.Windows.Forms.MessageBox.Show("このフォルダには幕の画像「makuga2.bmp」がありません。", "あっ", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -297,6 +307,7 @@ Partial Public Class hyoji
                 If My.Computer.FileSystem.FileExists(imageName) Then
                     Dim pictA As New Bitmap(System.Drawing.Image.FromFile(imageName))
                     pictA.MakeTransparent(System.Drawing.Color.White)
+                    If ichihen.haikeiA.Image IsNot Nothing Then ichihen.haikeiA.Image.Dispose()
                     ichihen.haikeiA.Image = pictA
                     ichihen.haikeiA.Show()
                 Else
@@ -311,6 +322,7 @@ Partial Public Class hyoji
                 If My.Computer.FileSystem.FileExists(imageName) Then
                     Dim pictB As New Bitmap(System.Drawing.Image.FromFile(imageName))
                     pictB.MakeTransparent(System.Drawing.Color.White)
+                    If ichihen.haikeiB.Image IsNot Nothing Then ichihen.haikeiB.Image.Dispose()
                     ichihen.haikeiB.Image = pictB
                     ichihen.haikeiB.Show()
                 Else

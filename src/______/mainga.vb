@@ -550,6 +550,7 @@ Public Class mainga
         pass0 = pic001.Items(loop0)
         ' A missing preview file leaves the earlier image in place.
         If My.Computer.FileSystem.FileExists(pass0) = True Then
+            If sentaku002.Image IsNot Nothing Then sentaku002.Image.Dispose()
             sentaku002.Image = Image.FromFile(pass0)
         End If
 

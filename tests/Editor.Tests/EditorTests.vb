@@ -99,6 +99,8 @@ Public Class EditorTests
                            Assert.Equal("二1", e.namaeH.Text)
                            Assert.False(e.dset.Enabled)
                            Assert.Equal(-Pitch2, e.ikisaki0.Top)
+                           e.ikihen.PerformClick()
+                           Assert.Equal(-Pitch2, e.ikisaki0.Top)
                        End Sub)
     End Sub
 
@@ -113,6 +115,12 @@ Public Class EditorTests
                            e.namaeH.Text = "京都"
                            e.Button1.PerformClick()
                            e.oset.PerformClick()
+                           ' With no row selected, or no number in select1, nothing is renamed or recoded.
+                           e.dataL.ClearSelected()
+                           e.Button1.PerformClick()
+                           e.dset.PerformClick()
+                           e.select1.Text = ""
+                           e.uset.PerformClick()
                            Assert.Equal("京都", d.taisyoL.Items(6))
                            Assert.Equal("o", d.jidoL.Items(6))
                            Assert.False(e.oset.Enabled)
