@@ -534,12 +534,13 @@ tuginonokosi:
             sosaban.sentaku0.Text = kaisuu
             '自動の場合上だとみなす
             i = 99
+            ima = Llist3.Items(ikikaisuu)
 
 maikaisuu5:
             Randomize()
             kaisuu = Int(wari2 * Rnd() + 0)
-            ' The lower pick uses Llist3 and wari2, but it compares against ima, the upper sign's
-            ' current letter.
+            ' The lower pick uses Llist3 and wari2, and ima now holds the lower sign's current
+            ' letter.
             sentaku = Llist3.Items(kaisuu)
             If sentaku = "u" And ima = "u" Then
                 GoTo kurikaesu5
@@ -767,7 +768,7 @@ tuginian4:
             Else
                 ikiima.Text = sentakuui
                 makudoflg2.Text = 2
-                zahyoI.Text = waridoux2
+                zahyoI.Text = waridoux2 * (nis + 1) * -1
                 ikizoka.Text = -1
             End If
         End If

@@ -108,6 +108,7 @@ Public Class mainga
 
         tn = pic001.Items(ss)
         If My.Computer.FileSystem.FileExists(tn) = True Then
+            If sentaku002.Image IsNot Nothing Then sentaku002.Image.Dispose()
             sentaku002.Image = System.Drawing.Image.FromFile(tn)
         End If
     End Sub
@@ -399,6 +400,7 @@ Public Class mainga
 
         tn = pic001.Items(ss)
         If My.Computer.FileSystem.FileExists(tn) = True Then
+            If sentaku002.Image IsNot Nothing Then sentaku002.Image.Dispose()
             sentaku002.Image = System.Drawing.Image.FromFile(tn)
         End If
     End Sub

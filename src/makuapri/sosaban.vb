@@ -768,7 +768,7 @@ Public Class sosaban
                         If sen1 <= xc Then
                             hyoji.ikiima.Text = sen1
                             hyoji.makudoflg2.Text = 2
-                            hyoji.zahyoI.Text = SO
+                            hyoji.zahyoI.Text = SO * (xc + 1) * -1
                             hyoji.ikizoka.Text = -1
                         End If
                     End If
@@ -1107,7 +1107,7 @@ Public Class sosaban
                     If sen1 <= xc Then
                         hyoji.ikiima.Text = sen1
                         hyoji.makudoflg2.Text = 2
-                        hyoji.zahyoI.Text = SO
+                        hyoji.zahyoI.Text = SO * (xc + 1) * -1
                         hyoji.ikizoka.Text = -1
                     End If
                 End If

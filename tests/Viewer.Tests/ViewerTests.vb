@@ -101,9 +101,10 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub AutoModeRollsInValidEntriesUntilSwitchedOff()
-        ' From entry 0 (u), the only valid picks are entry 2 (f) above and entry 1 (d) below.
+        ' From entries 0 (u above, d below), the only valid picks are entry 2 (f) above and entry 1 (u)
+        ' below.
         Dim root As String = NewRoot()
-        MakeSet(root, "a", SplitHeader, "unfo", "ndu")
+        MakeSet(root, "a", SplitHeader, "unfo", "dun")
         RunIn(root, Sub()
                         Open()
                         Panel().ComboBox1.SelectedIndex = 0
@@ -112,6 +113,8 @@ Public Class ViewerTests
                         Panel().Button3.PerformClick()
                         Assert.Equal("自動ＯＦＦ", Panel().Button3.Text)
                         Assert.False(Panel().Button1.Enabled)
+                        Assert.True(Pump(Function() Not Display().Timer6.Enabled))
+                        Assert.Equal(Tuple.Create("2", "1"), Tuple.Create(Panel().sentaku0.Text, Panel().sentaku1.Text))
                         Assert.True(Pump(Function() Display().syubetsu0.Top = -2 * Pitch1 And Display().ikisaki0.Top = -Pitch2 And Display().makudoflg.Text = "0" And Display().makudoflg2.Text = "0"))
                         Assert.False(Panel().Button1.Enabled)
                         Panel().Button3.PerformClick()
