@@ -7,7 +7,7 @@ Partial Public Class hyoji
     ''' maps to data index i up to meinL(7) and to i + 1 after it. For example, with meinL(7) = 5,
     ''' row 6 reads data row 7.
     ''' </summary>
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataL.SelectedIndexChanged
+    Private Sub dataL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataL.SelectedIndexChanged
         Dim selecti As Integer
         Dim kochecktemp As Integer
         selecti = dataL.SelectedIndex

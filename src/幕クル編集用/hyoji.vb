@@ -6,7 +6,7 @@ Partial Public Class hyoji
         mainga.Show()
     End Sub
 
-    Private Sub ListBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dataL.KeyDown
+    Private Sub dataL_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dataL.KeyDown
 
     End Sub
 
